@@ -95,5 +95,10 @@ Module Vars
     Public mStrTokenJSONResponse As String
     Public clTokenData As New TokenData
 
+    Public Sub Main(args As String())
+        If args.Length > 0 Then mApiUrl = args(0)
+        Application.Run(New FrmMain)
+    End Sub
+
 End Module
 #End Region
