@@ -19,6 +19,7 @@ Public Class FrmMain
 
                 Dim showFrmLogin As New FrmLogin
                 showFrmLogin.ShowDialog()
+                showFrmLogin.Dispose()
 
                 ' If mBoolLoginData is False after the dialog closes, the whole application ends
                 ' at once, with no retry.
@@ -49,6 +50,7 @@ Public Class FrmMain
             Next
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Usuarios", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End
         End Try
 
