@@ -38,7 +38,7 @@ Partial Class FrmMain
         Me.Label7 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.TxbUserEmail = New System.Windows.Forms.TextBox()
-        Me.TxbUserName_2 = New System.Windows.Forms.TextBox()
+        Me.TxbUserFullName = New System.Windows.Forms.TextBox()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.BtnSucAdicionales = New System.Windows.Forms.Button()
         CType(Me.DgvUsers, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -190,13 +190,13 @@ Partial Class FrmMain
         Me.TxbUserEmail.Size = New System.Drawing.Size(232, 20)
         Me.TxbUserEmail.TabIndex = 56
         '
-        'TxbUserName_2
+        'TxbUserFullName
         '
-        Me.TxbUserName_2.Location = New System.Drawing.Point(496, 68)
-        Me.TxbUserName_2.MaxLength = 512
-        Me.TxbUserName_2.Name = "TxbUserName_2"
-        Me.TxbUserName_2.Size = New System.Drawing.Size(232, 20)
-        Me.TxbUserName_2.TabIndex = 55
+        Me.TxbUserFullName.Location = New System.Drawing.Point(496, 68)
+        Me.TxbUserFullName.MaxLength = 512
+        Me.TxbUserFullName.Name = "TxbUserFullName"
+        Me.TxbUserFullName.Size = New System.Drawing.Size(232, 20)
+        Me.TxbUserFullName.TabIndex = 55
         '
         'Label6
         '
@@ -237,7 +237,7 @@ Partial Class FrmMain
         Me.Controls.Add(Me.Label7)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.TxbUserEmail)
-        Me.Controls.Add(Me.TxbUserName_2)
+        Me.Controls.Add(Me.TxbUserFullName)
         Me.Controls.Add(Me.Label6)
         Me.Controls.Add(Me.DgvUsers)
         Me.Font = New System.Drawing.Font("Consolas", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -267,7 +267,7 @@ Partial Class FrmMain
     Friend WithEvents Label7 As Label
     Friend WithEvents Label1 As Label
     Friend WithEvents TxbUserEmail As TextBox
-    Friend WithEvents TxbUserName_2 As TextBox
+    Friend WithEvents TxbUserFullName As TextBox
     Friend WithEvents Label6 As Label
     Friend WithEvents BtnSucAdicionales As Button
 End Class
